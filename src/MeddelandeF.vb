@@ -45,10 +45,10 @@ Public Class MeddelandeF
         ' one, so indexes 5 to 7 here and in the click and add-row handlers count it.
         DataGridView1.Columns.Insert(4, ch)
 
-        DataGridView1.Columns(0).Width = 0
-        DataGridView1.Columns(1).Width = 0
-        DataGridView1.Columns(2).Width = 0
-        DataGridView1.Columns(3).Width = 0
+        DataGridView1.Columns(0).Width = DataGridView1.Columns(0).MinimumWidth
+        DataGridView1.Columns(1).Width = DataGridView1.Columns(1).MinimumWidth
+        DataGridView1.Columns(2).Width = DataGridView1.Columns(2).MinimumWidth
+        DataGridView1.Columns(3).Width = DataGridView1.Columns(3).MinimumWidth
         DataGridView1.Columns(4).HeaderText = "Bekräfta"
         DataGridView1.Columns(4).Width = 70
         DataGridView1.Columns(5).Width = 620

@@ -38,7 +38,7 @@ Public Class PeriodHistorikF
         ' Sätta width pÅ Fält/Kolumner
         DataGridView1.Width = 900
         DataGridView1.RowHeadersWidth = 40
-        DataGridView1.Columns(0).Width = 0
+        DataGridView1.Columns(0).Width = DataGridView1.Columns(0).MinimumWidth
         DataGridView1.Columns(1).Width = 200
         DataGridView1.Columns(2).Width = 70
         DataGridView1.Columns(3).Width = 400
@@ -147,7 +147,9 @@ Public Class PeriodHistorikF
         If ds IsNot Nothing Then
             ds.Clear()
         End If
-        CreateDataSet()
+        ' Under Mono the grid must be unbound while the view is emptied and refilled.
+        DataGridView1.DataSource = Nothing
+        DataGridView1.DataSource = CreateDataSet().Tables(0).DefaultView
         DataGridView1.Refresh()
 
     End Sub

@@ -45,7 +45,7 @@ Public Class TekniskUtrustningF
 
         DataGridView1.RowHeadersWidth = 20
 
-        DataGridView1.Columns(1).Width = 0
+        DataGridView1.Columns(1).Width = DataGridView1.Columns(1).MinimumWidth
 
     End Sub
     ''' <summary>
@@ -59,6 +59,9 @@ Public Class TekniskUtrustningF
         If Not ds Is Nothing Then
             ds.Clear()                  'data set clears OLD values
         End If
+        ' Under Mono a grid still bound to the emptied view opens a pending new row that hides
+        ' the refilled rows, so the grid is unbound here and the callers bind the view again.
+        DataGridView1.DataSource = Nothing
 
         ' Save and Delete build the same connection string. All three must stay in step so
         ' searches and writes reach the same database.

@@ -1,0 +1,62 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Gemensamt för testerna: inställningarna som Sub Main läser, egna rader i databasen och
+''' meddelanderutor som stängs från testet.
+''' </summary>
+Module Hjalp
+    Sub Förbered()
+        LäsInställningar()
+    End Sub
+
+    Sub KörSql(databas As String, sql As String, ParamArray värden() As Object)
+        Förbered()
+        Using conn As New OdbcConnection("DSN=" & odbcsourcer & "; Database=" & databas & ";Uid=v2000;Pwd=" & odbclosen)
+            conn.Open()
+            Dim cmd As New OdbcCommand(sql, conn)
+            For Each värde In värden
+                cmd.Parameters.AddWithValue("?", värde)
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Function HämtaVärde(databas As String, sql As String, ParamArray värden() As Object) As Object
+        Using conn As New OdbcConnection("DSN=" & odbcsourcer & "; Database=" & databas & ";Uid=v2000;Pwd=" & odbclosen)
+            conn.Open()
+            Dim cmd As New OdbcCommand(sql, conn)
+            For Each värde In värden
+                cmd.Parameters.AddWithValue("?", värde)
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Kör åtgärden; varje meddelanderuta som visas under tiden besvaras med svar. Ger rutornas
+    ''' texter, en per rad.
+    ''' </summary>
+    Function Meddelanden(åtgärd As Action, Optional svar As DialogResult = DialogResult.OK) As String
+        Dim texter As String = ""
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Visible AndAlso f.GetType().Name = "MessageBoxForm" Then
+                                       texter &= f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f) & vbLf
+                                       f.DialogResult = svar
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            åtgärd()
+            Application.DoEvents()
+        Finally
+            t.Stop()
+        End Try
+        Return texter
+    End Function
+End Module
