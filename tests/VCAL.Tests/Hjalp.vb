@@ -35,6 +35,21 @@ Module Hjalp
     End Function
 
     ''' <summary>
+    ''' Värdena i kolumnen för alla rader utom den nya, åtskilda med komma.
+    ''' </summary>
+    Function Kolumn(grid As DataGridView, index As Integer) As String
+        Return String.Join(",", grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(index).Value.ToString()))
+    End Function
+
+    ''' <summary>
+    ''' Anropar kontrollens skyddade On-metod, som när användaren gör händelsen.
+    ''' </summary>
+    Sub Händelse(kontroll As Control, metod As String, e As EventArgs)
+        kontroll.GetType().GetMethod(metod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kontroll, {e})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
     ''' Kör åtgärden; varje meddelanderuta som visas under tiden besvaras med svar. Ger rutornas
     ''' texter, en per rad.
     ''' </summary>
