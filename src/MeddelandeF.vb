@@ -117,6 +117,12 @@ Public Class MeddelandeF
         End If
     End Sub
 
+    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
+        ' Under Mono the grid fails when an edit ends on a new row that is still pending in the
+        ' view, so the row is committed as soon as a cell edit ends.
+        DataGridView1.BindingContext(DataGridView1.DataSource).EndCurrentEdit()
+    End Sub
+
     Private Sub DataGridView1_UserAddedRow(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.UserAddedRow
 
         ' Fills the hidden columns and marks a new row as unconfirmed.
