@@ -144,12 +144,14 @@ Public Class PeriodHistorikF
     Private Sub PeriodiskaUppgifternaCB_SelectedIndexChanged(sender As Object, e As EventArgs) Handles PeriodiskaUppgifternaCB.SelectedIndexChanged
         DataGridView1.DataSource = CreateDataSet().Tables(0).DefaultView
 
+        ' Under Mono emptying the view while the grid shows its new-row placeholder opens a
+        ' pending new row that hides the refilled rows, so the placeholder is off meanwhile.
+        DataGridView1.AllowUserToAddRows = False
         If ds IsNot Nothing Then
             ds.Clear()
         End If
-        ' Under Mono the grid must be unbound while the view is emptied and refilled.
-        DataGridView1.DataSource = Nothing
-        DataGridView1.DataSource = CreateDataSet().Tables(0).DefaultView
+        CreateDataSet()
+        DataGridView1.AllowUserToAddRows = True
         DataGridView1.Refresh()
 
     End Sub

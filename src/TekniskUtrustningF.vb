@@ -56,12 +56,12 @@ Public Class TekniskUtrustningF
 
         ' Fill adds rows to tables already in the DataSet, so old rows are cleared first to keep
         ' earlier results out of the new ones.
+        ' Under Mono emptying the view while the grid shows its new-row placeholder opens a
+        ' pending new row that hides the refilled rows, so the placeholder is off until the fill.
+        DataGridView1.AllowUserToAddRows = False
         If Not ds Is Nothing Then
             ds.Clear()                  'data set clears OLD values
         End If
-        ' Under Mono a grid still bound to the emptied view opens a pending new row that hides
-        ' the refilled rows, so the grid is unbound here and the callers bind the view again.
-        DataGridView1.DataSource = Nothing
 
         ' Save and Delete build the same connection string. All three must stay in step so
         ' searches and writes reach the same database.
@@ -109,6 +109,7 @@ Public Class TekniskUtrustningF
         End With
         dtAdapter.SelectCommand = objCmd
         dtAdapter.Fill(ds)
+        DataGridView1.AllowUserToAddRows = True
 
         Return (ds)
     End Function
@@ -781,6 +782,8 @@ Public Class TekniskUtrustningF
             End If
             i = i + 1
         Next row
+        ' Mono does not repaint rows whose style changed, so the grid is repainted here.
+        DataGridView1.Invalidate()
     End Sub
 
 
