@@ -36,8 +36,11 @@ Public Class DataGridViewMaskedTextBoxCell
     '</overload>
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
         ' Base setup runs first. The mask is then set before Text, so the value is laid into the
-        ' mask.
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        ' mask. Mono's text box cell would put its own editor in the grid in place of the masked
+        ' one, and Mono's grid does the base setup itself, so there the base is left out.
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        End If
         ' If the grid's editor is not a MaskedEditingControl, none of these settings are applied.
         Dim control As MaskedEditingControl = TryCast(Me.DataGridView.EditingControl, MaskedEditingControl)
 
@@ -54,6 +57,18 @@ Public Class DataGridViewMaskedTextBoxCell
             control.SelectAll()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Mono's grid parses the edited text with the bound column's converter before its
+    ''' CellValidating sees it, and raises no CellParsing, so the text is handed on as the String
+    ''' of ValueType, and empty text as the null value, for the grid's handlers to judge.
+    ''' </summary>
+    Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As ComponentModel.TypeConverter, ByVal valueTypeConverter As ComponentModel.TypeConverter) As Object
+        If String.IsNullOrWhiteSpace(CStr(formattedValue)) Then
+            Return cellStyle.DataSourceNullValue
+        End If
+        Return formattedValue
+    End Function
 
     Public Overrides ReadOnly Property EditType() As Type
         Get

@@ -34,6 +34,11 @@ Public Class MaskedEditingControl
 
     Public Function GetEditingControlFormattedValue(ByVal context As DataGridViewDataErrorContexts) As Object _
                                                 Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
+        ' Under Mono Text keeps the literals when nothing is typed ("    -  -" for 0000-00-00),
+        ' where .NET gives an empty string, so an empty box gives an empty string here.
+        If Me.MaskedTextProvider.AssignedEditPositionCount = 0 Then
+            Return String.Empty
+        End If
         Return Me.Text
     End Function
 
