@@ -7,23 +7,12 @@ Imports System.Reflection
 ''' meddelanderutor som stängs från testet.
 ''' </summary>
 Module Hjalp
-    Sub Förbered()
-        LäsInställningar()
-    End Sub
-
     Sub KörSql(databas As String, sql As String, ParamArray värden() As Object)
-        Förbered()
-        Using conn As New OdbcConnection("DSN=" & odbcsourcer & "; Database=" & databas & ";Uid=v2000;Pwd=" & odbclosen)
-            conn.Open()
-            Dim cmd As New OdbcCommand(sql, conn)
-            For Each värde In värden
-                cmd.Parameters.AddWithValue("?", värde)
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
+        HämtaVärde(databas, sql, värden)
     End Sub
 
     Function HämtaVärde(databas As String, sql As String, ParamArray värden() As Object) As Object
+        LäsInställningar()
         Using conn As New OdbcConnection("DSN=" & odbcsourcer & "; Database=" & databas & ";Uid=v2000;Pwd=" & odbclosen)
             conn.Open()
             Dim cmd As New OdbcCommand(sql, conn)
@@ -32,6 +21,16 @@ Module Hjalp
             Next
             Return cmd.ExecuteScalar()
         End Using
+    End Function
+
+    ''' <summary>
+    ''' Visar formuläret som programmet gör; Load körs.
+    ''' </summary>
+    Function Öppna(Of T As {Form, New})() As T
+        Dim f As New T
+        f.Show()
+        Application.DoEvents()
+        Return f
     End Function
 
     ''' <summary>

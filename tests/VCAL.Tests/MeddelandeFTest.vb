@@ -9,9 +9,7 @@ Public Class MeddelandeFTest
                "('20261201100000000','Klient1','VCAL 1.0','2026-12-01','Backup i natt','Info','Obekräftad'), " &
                "('20261210100000000','Alla','VCAL 1.0','2026-12-10','Ny version','Info','Obekräftad'), " &
                "('20261211100000000','Annan','VCAL 1.0','2026-12-11','Syns inte','Info','Obekräftad')")
-        f = New MeddelandeF()
-        f.Show()
-        Application.DoEvents()
+        f = Öppna(Of MeddelandeF)()
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose

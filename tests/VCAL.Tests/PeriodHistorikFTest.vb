@@ -10,15 +10,8 @@ Public Class PeriodHistorikFTest
         KörSql("VCalender", "INSERT INTO Periodarkiv (PeriodID, Datum, Utfört) VALUES " &
                "('Filterbyte','2025-03-01','Filter 2025'), ('Brandlarm','2026-01-15','Larm 2026'), " &
                "('Filterbyte','2010-05-05','Filter 2010'), ('Brandlarm','2099-01-01','Larm 2099')")
-        f = Öppna()
+        f = Öppna(Of PeriodHistorikF)()
     End Sub
-
-    Function Öppna() As PeriodHistorikF
-        Dim nytt As New PeriodHistorikF()
-        nytt.Show()
-        Application.DoEvents()
-        Return nytt
-    End Function
 
     Sub Dispose() Implements IDisposable.Dispose
         f.Dispose()
@@ -36,7 +29,7 @@ Public Class PeriodHistorikFTest
     Sub P1_IngenAllaUtanUppgifter()
         KörSql("VCalender", "DELETE FROM PeriodReg")
         f.Dispose()
-        f = Öppna()
+        f = Öppna(Of PeriodHistorikF)()
         Assert.Empty(f.PeriodiskaUppgifternaCB.Items)
     End Sub
 
@@ -50,7 +43,6 @@ Public Class PeriodHistorikFTest
         f.TOMTB.Text = "2025-12-31"
         f.PeriodiskaUppgifternaCB.SelectedIndex = 1
         Assert.Equal("Filter 2025,Filter 2010", Kolumn(f.DataGridView1, 3))
-        Console.WriteLine("widths=" & String.Join(",", f.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Width & c.DataPropertyName)))
         f.AvslutaB.PerformClick()
         Assert.False(f.Visible)
     End Sub

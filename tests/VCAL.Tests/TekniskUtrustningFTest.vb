@@ -10,9 +10,7 @@ Public Class TekniskUtrustningFTest
         KörSql("VCalender", "INSERT INTO TekniskUtrustning (UtrID, UtrustningsTyp, UtrBenämning, UtrInfo, Lokal) VALUES " &
                "('100','Enkel','Pump','Tryck','B201'), ('105','KomplettInfo','Fläkt','Stor','B2-Lager'), " &
                "('200','Enkel','Kyl','','C301'), ('300','X','Kort','','B201')")
-        f = New TekniskUtrustningF()
-        f.Show()
-        Application.DoEvents()
+        f = Öppna(Of TekniskUtrustningF)()
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose

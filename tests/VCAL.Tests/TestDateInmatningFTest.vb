@@ -6,9 +6,7 @@ Public Class TestDateInmatningFTest
     Sub New()
         KörSql("VCalender", "DELETE FROM TestForm")
         KörSql("VCalender", "INSERT INTO TestForm (Namn, Date1, Date2) VALUES ('Bertil','2025-01-02',NULL), ('Anna','2024-12-31','2025-06-07')")
-        f = New TestDateInmatningF()
-        f.Show()
-        Application.DoEvents()
+        f = Öppna(Of TestDateInmatningF)()
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
