@@ -74,3 +74,16 @@ Module Hjalp
         Return texter
     End Function
 End Module
+
+''' <summary>
+''' Ett test av formuläret f, som stängs efter varje test.
+''' </summary>
+Public MustInherit Class FormulärTest(Of T As Form)
+    Implements IDisposable
+
+    Protected f As T
+
+    Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+End Class

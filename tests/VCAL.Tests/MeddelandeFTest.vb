@@ -1,7 +1,5 @@
 Public Class MeddelandeFTest
-    Implements IDisposable
-
-    ReadOnly f As MeddelandeF
+    Inherits FormulärTest(Of MeddelandeF)
 
     Sub New()
         KörSql("Emailrelay", "DELETE FROM Programmeddelande")
@@ -10,10 +8,6 @@ Public Class MeddelandeFTest
                "('20261210100000000','Alla','VCAL 1.0','2026-12-10','Ny version','Info','Obekräftad'), " &
                "('20261211100000000','Annan','VCAL 1.0','2026-12-11','Syns inte','Info','Obekräftad')")
         f = Öppna(Of MeddelandeF)()
-    End Sub
-
-    Sub Dispose() Implements IDisposable.Dispose
-        f.Dispose()
     End Sub
 
     Function Bekräftad(id As String) As Object

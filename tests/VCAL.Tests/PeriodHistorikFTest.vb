@@ -1,7 +1,5 @@
 Public Class PeriodHistorikFTest
-    Implements IDisposable
-
-    Dim f As PeriodHistorikF
+    Inherits FormulärTest(Of PeriodHistorikF)
 
     Sub New()
         KörSql("VCalender", "DELETE FROM PeriodReg")
@@ -11,10 +9,6 @@ Public Class PeriodHistorikFTest
                "('Filterbyte','2025-03-01','Filter 2025'), ('Brandlarm','2026-01-15','Larm 2026'), " &
                "('Filterbyte','2010-05-05','Filter 2010'), ('Brandlarm','2099-01-01','Larm 2099')")
         f = Öppna(Of PeriodHistorikF)()
-    End Sub
-
-    Sub Dispose() Implements IDisposable.Dispose
-        f.Dispose()
     End Sub
 
     <Fact>

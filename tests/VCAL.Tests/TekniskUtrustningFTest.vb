@@ -1,9 +1,7 @@
 Imports System.IO
 
 Public Class TekniskUtrustningFTest
-    Implements IDisposable
-
-    ReadOnly f As TekniskUtrustningF
+    Inherits FormulärTest(Of TekniskUtrustningF)
 
     Sub New()
         KörSql("VCalender", "DELETE FROM TekniskUtrustning")
@@ -11,10 +9,6 @@ Public Class TekniskUtrustningFTest
                "('100','Enkel','Pump','Tryck','B201'), ('105','KomplettInfo','Fläkt','Stor','B2-Lager'), " &
                "('200','Enkel','Kyl','','C301'), ('300','X','Kort','','B201')")
         f = Öppna(Of TekniskUtrustningF)()
-    End Sub
-
-    Sub Dispose() Implements IDisposable.Dispose
-        f.Dispose()
     End Sub
 
     Sub Sök(ruta As TextBox, text As String)

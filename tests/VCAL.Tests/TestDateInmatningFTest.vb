@@ -1,16 +1,10 @@
 Public Class TestDateInmatningFTest
-    Implements IDisposable
-
-    Dim f As TestDateInmatningF
+    Inherits FormulärTest(Of TestDateInmatningF)
 
     Sub New()
         KörSql("VCalender", "DELETE FROM TestForm")
         KörSql("VCalender", "INSERT INTO TestForm (Namn, Date1, Date2) VALUES ('Bertil','2025-01-02',NULL), ('Anna','2024-12-31','2025-06-07')")
         f = Öppna(Of TestDateInmatningF)()
-    End Sub
-
-    Sub Dispose() Implements IDisposable.Dispose
-        f.Dispose()
     End Sub
 
     ''' <summary>
