@@ -33,6 +33,7 @@ Public Class MeddelandeF
         Gnamn.Text = Firmanamn
 
         DataGridView1.DataSource = CreateDataSet().Tables(0).DefaultView
+        AddHandler ds.Tables(0).DefaultView.ListChanged, AddressOf Vy_ListChanged
 
         Dim style As DataGridViewCellStyle
         style = DataGridView1.ColumnHeadersDefaultCellStyle
@@ -117,10 +118,56 @@ Public Class MeddelandeF
         End If
     End Sub
 
+    Dim redigeringAvslutas As Boolean
+
     Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
-        ' Under Mono the grid fails when an edit ends on a new row that is still pending in the
-        ' view, so the row is committed as soon as a cell edit ends.
+        ' The edited row, a new one too, is committed to the view as soon as a cell edit ends.
+        redigeringAvslutas = True
         DataGridView1.BindingContext(DataGridView1.DataSource).EndCurrentEdit()
+        redigeringAvslutas = False
+        NyRadAvslutad()
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono the grid commits an open new row as soon as the current row changes, also when
+    ''' nothing was typed into it. A new row committed that way, not by an ended cell edit, is taken
+    ''' away again.
+    ''' </summary>
+    Private Sub Vy_ListChanged(sender As Object, e As ComponentModel.ListChangedEventArgs)
+        Dim vy As DataView = sender
+        If Not DataGridView1.AllowUserToAddRows AndAlso Not redigeringAvslutas AndAlso e.ListChangedType = ComponentModel.ListChangedType.ItemAdded AndAlso
+            Not vy(e.NewIndex).IsNew Then
+            vy(e.NewIndex).Delete()
+            NyRadAvslutad()
+        End If
+    End Sub
+
+    Private Sub DataGridView1_CurrentCellChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellChanged
+        ' Mono's grid opens a new row when its placeholder row becomes current. From the last row, or
+        ' in an empty grid, it opens two and commits the first one empty; with no current cell
+        ' meanwhile it opens one.
+        Dim cell As DataGridViewCell = DataGridView1.CurrentCell
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso cell IsNot Nothing AndAlso cell.RowIndex = DataGridView1.NewRowIndex AndAlso
+            cell.RowIndex >= DataGridView1.BindingContext(DataGridView1.DataSource).Count Then
+            DataGridView1.CurrentCell = Nothing
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono the placeholder row is off while a new row is open (see UserAddedRow). When the
+    ''' row is committed or taken away, the extra row that Mono's grid shows for a committed new row
+    ''' goes, the grid's private mark of an open new row, which nothing public clears, is cleared,
+    ''' and the placeholder row comes back.
+    ''' </summary>
+    Private Sub NyRadAvslutad()
+        If DataGridView1.AllowUserToAddRows Then
+            Return
+        End If
+        If DataGridView1.Rows.Count > DataGridView1.BindingContext(DataGridView1.DataSource).Count Then
+            DataGridView1.Rows.RemoveAt(DataGridView1.Rows.Count - 1)
+        End If
+        GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(DataGridView1, False)
+        DataGridView1.AllowUserToAddRows = True
     End Sub
 
     Private Sub DataGridView1_UserAddedRow(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.UserAddedRow
@@ -131,6 +178,13 @@ Public Class MeddelandeF
         DataGridView1((2), DataGridView1.CurrentRow.Index).Value = Prognamn & " " & vernr
         DataGridView1((3), DataGridView1.CurrentRow.Index).Value = today
         DataGridView1((7), DataGridView1.CurrentRow.Index).Value = "Obekräftad"
+        ' Mono's grid cancels an open new row and opens another whenever the current cell moves while
+        ' its placeholder row is on, so the placeholder is off until the row is committed or taken
+        ' away (NyRadAvslutad). The message cell becomes current.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            DataGridView1.AllowUserToAddRows = False
+            DataGridView1.CurrentCell = DataGridView1(5, DataGridView1.CurrentRow.Index)
+        End If
 
 
     End Sub

@@ -23,30 +23,58 @@ Public Class MeddelandeFTest
                      String.Join("|", f.Ver.Text, f.Huvud.Text, f.datum.Text, f.KlientIdl.Text, f.odbcsource.Text, f.databas.Text, f.Gnamn.Text))
     End Sub
 
+    ''' <summary>
+    ''' Klickar mitt i cellen som användaren: musknappen ned och upp.
+    ''' </summary>
+    Sub Klicka(kolumn As Integer, rad As Integer)
+        Dim ruta = f.DataGridView1.GetCellDisplayRectangle(kolumn, rad, False)
+        Dim mus As New MouseEventArgs(MouseButtons.Left, 1, ruta.X + ruta.Width \ 2, ruta.Y + ruta.Height \ 2, 0)
+        For Each metod In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            Händelse(f.DataGridView1, metod, mus)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Skriver texten tecken för tecken genom rutnätets tangenthantering och trycker Enter i
+    ''' redigeringsrutan.
+    ''' </summary>
+    Sub SkrivOchEnter(text As String)
+        Dim g = f.DataGridView1
+        Dim tangenter = g.GetType().GetMethod("ProcessKeyEventArgs", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each tecken In text
+            tangenter.Invoke(g, {Message.Create(g.Handle, &H102, New IntPtr(AscW(tecken)), IntPtr.Zero)})
+        Next
+        g.EditingControl.PreProcessMessage(Message.Create(g.EditingControl.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
+        Application.DoEvents()
+    End Sub
+
+    Function Ny(meddelande As String) As Object
+        Return HämtaVärde("Emailrelay", "SELECT CONCAT_WS('|', LENGTH(MeddelandeID), KlientID, Program, Datum, Bekräftad) FROM Programmeddelande WHERE Meddelande = ?", meddelande)
+    End Function
+
     <Fact>
-    Sub M2_BekräftaSkriverDagensDatumSomSparas()
-        f.DataGridView1.CurrentCell = f.DataGridView1(4, 1)
-        Händelse(f.DataGridView1, "OnCellContentClick", New DataGridViewCellEventArgs(4, 1))
+    Sub M2_BekräftelseSedanNyRadSparasBåda()
+        Klicka(4, 1)
         Assert.Equal(today, f.DataGridView1(7, 1).Value)
+        Klicka(5, f.DataGridView1.NewRowIndex)
+        SkrivOchEnter("Ny skrivare")
         f.Spara.PerformClick()
         Assert.Equal(today, Bekräftad("20261201100000000"))
         Assert.Equal("Obekräftad", Bekräftad("20261210100000000"))
+        Assert.Equal("17|Klient1|VCAL 1.0|" & today & "|Obekräftad", Ny("Ny skrivare"))
+        Assert.Equal(4, CInt(HämtaVärde("Emailrelay", "SELECT COUNT(*) FROM Programmeddelande")))
     End Sub
 
     <Fact>
-    Sub M3_NyRadFyllsOchInfogas()
-        Dim g = f.DataGridView1
-        g.Focus()
-        g.CurrentCell = g(5, g.NewRowIndex)
-        g.BeginEdit(True)
-        g.EditingControl.Text = "Hej"
-        g.NotifyCurrentCellDirty(True)
-        g.EndEdit()
+    Sub M3_TvåNyaRaderFyllsOchInfogas()
+        Klicka(5, f.DataGridView1.NewRowIndex)
+        SkrivOchEnter("Ett")
+        Klicka(5, f.DataGridView1.NewRowIndex)
+        SkrivOchEnter("Två")
         f.Spara.PerformClick()
-        Dim id = HämtaVärde("Emailrelay", "SELECT MeddelandeID FROM Programmeddelande WHERE Meddelande = 'Hej'")
-        Assert.Equal(17, id.ToString().Length)
-        Assert.Equal("Klient1|VCAL 1.0|" & today & "|Obekräftad",
-                     HämtaVärde("Emailrelay", "SELECT CONCAT_WS('|', KlientID, Program, Datum, Bekräftad) FROM Programmeddelande WHERE MeddelandeID = ?", id))
+        Assert.Equal("17|Klient1|VCAL 1.0|" & today & "|Obekräftad", Ny("Ett"))
+        Assert.Equal("17|Klient1|VCAL 1.0|" & today & "|Obekräftad", Ny("Två"))
+        Assert.Equal(5, CInt(HämtaVärde("Emailrelay", "SELECT COUNT(*) FROM Programmeddelande")))
     End Sub
 
     <Fact>
