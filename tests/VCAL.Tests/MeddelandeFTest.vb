@@ -48,6 +48,10 @@ Public Class MeddelandeFTest
         Application.DoEvents()
     End Sub
 
+    Function Antal() As Integer
+        Return CInt(HämtaVärde("Emailrelay", "SELECT COUNT(*) FROM Programmeddelande"))
+    End Function
+
     Function Ny(meddelande As String) As Object
         Return HämtaVärde("Emailrelay", "SELECT CONCAT_WS('|', LENGTH(MeddelandeID), KlientID, Program, Datum, Bekräftad) FROM Programmeddelande WHERE Meddelande = ?", meddelande)
     End Function
@@ -62,7 +66,7 @@ Public Class MeddelandeFTest
         Assert.Equal(today, Bekräftad("20261201100000000"))
         Assert.Equal("Obekräftad", Bekräftad("20261210100000000"))
         Assert.Equal("17|Klient1|VCAL 1.0|" & today & "|Obekräftad", Ny("Ny skrivare"))
-        Assert.Equal(4, CInt(HämtaVärde("Emailrelay", "SELECT COUNT(*) FROM Programmeddelande")))
+        Assert.Equal(4, Antal())
     End Sub
 
     <Fact>
@@ -74,13 +78,13 @@ Public Class MeddelandeFTest
         f.Spara.PerformClick()
         Assert.Equal("17|Klient1|VCAL 1.0|" & today & "|Obekräftad", Ny("Ett"))
         Assert.Equal("17|Klient1|VCAL 1.0|" & today & "|Obekräftad", Ny("Två"))
-        Assert.Equal(5, CInt(HämtaVärde("Emailrelay", "SELECT COUNT(*) FROM Programmeddelande")))
+        Assert.Equal(5, Antal())
     End Sub
 
     <Fact>
     Sub M4_SparaUtanÄndringOchAvsluta()
         f.Spara.PerformClick()
-        Assert.Equal(3, CInt(HämtaVärde("Emailrelay", "SELECT COUNT(*) FROM Programmeddelande")))
+        Assert.Equal(3, Antal())
         Assert.Equal("Obekräftad", Bekräftad("20261201100000000"))
         f.AvslutaK.PerformClick()
         Assert.False(f.Visible)
