@@ -174,96 +174,104 @@ Public Class TekniskUtrustningF
         strODBC = "DSN=" + odbcsourcer + "; Database=" + CalenderDataBasnamn + ";Uid=v2000;Pwd=" + odbclosen
         objtransConn = New OdbcConnection(strODBC)
         objtransConn.Open()
-        strSQL = "DELETE FROM TekniskUtrustning "
-        strSQL = strSQL + " Where UtrID = ? "
-        Dim objcmd As New OdbcCommand(strSQL, objtransConn)
-        objcmd.Parameters.AddWithValue("?", UtrIDTB.Text)
-        objcmd.ExecuteNonQuery()
+        ' The delete and the insert are one transaction, so an item whose insert fails keeps
+        ' its old row. Close rolls back what was not committed.
+        Dim objtrans As OdbcTransaction = objtransConn.BeginTransaction()
+        Try
+            strSQL = "DELETE FROM TekniskUtrustning "
+            strSQL = strSQL + " Where UtrID = ? "
+            Dim objcmd As New OdbcCommand(strSQL, objtransConn, objtrans)
+            objcmd.Parameters.AddWithValue("?", UtrIDTB.Text)
+            objcmd.ExecuteNonQuery()
 
-        Dim kältext As String, kvaltext As String   'kältext kolummnamet, kvaltext kolumnvärdet
-        Dim värden As New List(Of String)
+            Dim kältext As String, kvaltext As String   'kältext kolummnamet, kvaltext kolumnvärdet
+            Dim värden As New List(Of String)
 
-        kältext = ""
-        kvaltext = ""
+            kältext = ""
+            kvaltext = ""
 
-        ' Column names and "?" markers are built side by side, and each value goes into värden in
-        ' the same step. The three must keep the same order and length (20 each) because the
-        ' markers bind by position.
-        strSQL = "INSERT INTO  TekniskUtrustning"
-        kältext = kältext + "UtrID" + ","
-        kvaltext = kvaltext + "?" + ","
-        värden.Add(UtrIDTB.Text)
-        kältext = kältext + "UtrustningsTyp" + ","
-        kvaltext = kvaltext + "?" + ","
-        värden.Add(UtrustningstypCB.Text)
-        kältext = kältext + "UtrBenämning" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(UtrBenämningTB.Text)
-        kältext = kältext + "UtrInfo" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(UtrInfoTB.Text)
-        kältext = kältext + "Fastighet" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(FastighetTB.Text)
-        kältext = kältext + "Lokal" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(LokalTB.Text)
-        kältext = kältext + "Ansvarig" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(AnsvarigTB.Text)
-        kältext = kältext + "Anskaffningsår" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(AnskaffningsårTB.Text)
-        kältext = kältext + "TillverkareModel" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(ModelTB.Text)
-        kältext = kältext + "Leverantör" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(LeverantörTB.Text)
-        kältext = kältext + "Underhållbehov" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(UnderhållningsBehovTB.Text)
-        kältext = kältext + "UnderhållsInstruktioner" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(UndhållsinstruktionerTB.Text)
-        kältext = kältext + "Inköpkostnad" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(InköpskostnadTB.Text)
-        kältext = kältext + "Värde" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(VärdeTB.Text)
-        kältext = kältext + "Status" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(StatusTB.Text)
-        kältext = kältext + "DokumentationFil" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(InfoDokumentATB.Text)
-        kältext = kältext + "BildFil1" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(InfoDokumentBTB.Text)
-        kältext = kältext + "BildFil2" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(InfoDokumentCTB.Text)
-        kältext = kältext + "BildFil3" + ", "
-        kvaltext = kvaltext + "?" + ", "
-        värden.Add(InfoDokumentDTB.Text)
-        ' Last column, so it has no trailing comma.
-        kältext = kältext + "Serienummer "
-        kvaltext = kvaltext + "? "
-        värden.Add(SerienummerTB.Text)
+            ' Column names and "?" markers are built side by side, and each value goes into värden in
+            ' the same step. The three must keep the same order and length (20 each) because the
+            ' markers bind by position.
+            strSQL = "INSERT INTO  TekniskUtrustning"
+            kältext = kältext + "UtrID" + ","
+            kvaltext = kvaltext + "?" + ","
+            värden.Add(UtrIDTB.Text)
+            kältext = kältext + "UtrustningsTyp" + ","
+            kvaltext = kvaltext + "?" + ","
+            värden.Add(UtrustningstypCB.Text)
+            kältext = kältext + "UtrBenämning" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(UtrBenämningTB.Text)
+            kältext = kältext + "UtrInfo" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(UtrInfoTB.Text)
+            kältext = kältext + "Fastighet" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(FastighetTB.Text)
+            kältext = kältext + "Lokal" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(LokalTB.Text)
+            kältext = kältext + "Ansvarig" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(AnsvarigTB.Text)
+            kältext = kältext + "Anskaffningsår" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(AnskaffningsårTB.Text)
+            kältext = kältext + "TillverkareModel" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(ModelTB.Text)
+            kältext = kältext + "Leverantör" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(LeverantörTB.Text)
+            kältext = kältext + "Underhållbehov" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(UnderhållningsBehovTB.Text)
+            kältext = kältext + "UnderhållsInstruktioner" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(UndhållsinstruktionerTB.Text)
+            kältext = kältext + "Inköpkostnad" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(InköpskostnadTB.Text)
+            kältext = kältext + "Värde" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(VärdeTB.Text)
+            kältext = kältext + "Status" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(StatusTB.Text)
+            kältext = kältext + "DokumentationFil" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(InfoDokumentATB.Text)
+            kältext = kältext + "BildFil1" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(InfoDokumentBTB.Text)
+            kältext = kältext + "BildFil2" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(InfoDokumentCTB.Text)
+            kältext = kältext + "BildFil3" + ", "
+            kvaltext = kvaltext + "?" + ", "
+            värden.Add(InfoDokumentDTB.Text)
+            ' Last column, so it has no trailing comma.
+            kältext = kältext + "Serienummer "
+            kvaltext = kvaltext + "? "
+            värden.Add(SerienummerTB.Text)
 
-        strSQL = strSQL + "(" + kältext + ")" + " VALUES ("
-        strSQL = strSQL + kvaltext + ");"
-        objcmd = New OdbcCommand(strSQL, objtransConn)
-        For Each värde As String In värden
-            objcmd.Parameters.AddWithValue("?", värde)
-        Next
-        objcmd.ExecuteNonQuery()
-        objtransConn.Close()
+            strSQL = strSQL + "(" + kältext + ")" + " VALUES ("
+            strSQL = strSQL + kvaltext + ");"
+            objcmd = New OdbcCommand(strSQL, objtransConn, objtrans)
+            For Each värde As String In värden
+                objcmd.Parameters.AddWithValue("?", värde)
+            Next
+            objcmd.ExecuteNonQuery()
+            objtrans.Commit()
+        Finally
+            objtransConn.Close()
+        End Try
         ' This is a late-bound call through DataSource, which holds a DataView here. The bound
         ' table is emptied before the grid gets the reloaded view.
         DataGridView1.DataSource.Table.Rows.Clear()
         DataGridView1.DataSource = CreateDataSet().Tables(0).DefaultView
+        ChangeColor1()
 
     End Sub
 
@@ -676,11 +684,14 @@ Public Class TekniskUtrustningF
             strSQL = strSQL + " Where UtrID = ? "
             Dim objcmd As New OdbcCommand(strSQL, objtransConn)
             objcmd.Parameters.AddWithValue("?", UtrIDTB.Text)
-            objcmd.ExecuteNonQuery()
-
-            objtransConn.Close()
+            Try
+                objcmd.ExecuteNonQuery()
+            Finally
+                objtransConn.Close()
+            End Try
             DataGridView1.DataSource.Table.Rows.Clear()
             DataGridView1.DataSource = CreateDataSet().Tables(0).DefaultView
+            ChangeColor1()
             MessageBox.Show("Raderad")
         Else
             MessageBox.Show("Ej raderad")

@@ -96,6 +96,12 @@ Public Class TekniskUtrustningFTest
         f.SparaB.PerformClick()
         Assert.Equal("100,105,200,400", Kolumn(f.DataGridView1, 0))
         Assert.Equal("Ny pump", f.DataGridView1(2, 0).Value)
+
+        ' Ett insättningsfel (texten är för lång för kolumnen) lämnar den gamla raden kvar.
+        KlickaRad(1)
+        f.AnskaffningsårTB.Text = "Köpt begagnad, året okänt"
+        Assert.Throws(Of OdbcException)(Sub() f.SparaB.PerformClick())
+        Assert.Equal("Fläkt", HämtaVärde("VCalender", "SELECT UtrBenämning FROM TekniskUtrustning WHERE UtrID = '105'"))
     End Sub
 
     <Fact>
