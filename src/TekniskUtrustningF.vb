@@ -1,8 +1,4 @@
 Imports System.IO
-Imports System.Reflection.Emit
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.StartPanel
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ToolBar
 Imports System.Data.Odbc
 
 Public Class TekniskUtrustningF
