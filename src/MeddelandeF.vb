@@ -60,18 +60,18 @@ Public Class MeddelandeF
     Public Function CreateDataSet() As DataSet
         Dim constring As String = "DSN=VadminODBC; Database=Emailrelay ;Uid=v2000;Pwd=" & odbclosen
 
-        Dim constring2 As String = ""
-        constring2 = "SELECT * FROM Programmeddelande "
+        Dim strSQL As String = ""
+        strSQL = "SELECT * FROM Programmeddelande "
         ' ODBC binds the ? markers by position, so the parameter name is ignored and the order of
         ' the added parameters must match. Rows for 'Alla' are shown to every client.
-        constring2 += " where KlientID = ? "
-        constring2 += " or  KlientID = 'Alla' "
+        strSQL += " where KlientID = ? "
+        strSQL += " or  KlientID = 'Alla' "
         'Order By nedan
-        constring2 += " order by datum desc"
+        strSQL += " order by datum desc"
         objConn.ConnectionString = constring
         With objCmd
             .Connection = objConn
-            .CommandText = constring2
+            .CommandText = strSQL
             .CommandType = CommandType.Text
             ' objCmd is a field and is reused, so clearing prevents a second parameter from
             ' building up.

@@ -98,11 +98,11 @@ Public Class PeriodHistorikF
 
         MyConnection.Open()
 
-        Dim value1 As String
-        value1 = "SELECT * FROM PeriodReg "
-        value1 &= "  Where PeriodiskID > ?  "
+        Dim strSQL As String
+        strSQL = "SELECT * FROM PeriodReg "
+        strSQL &= "  Where PeriodiskID > ?  "
 
-        value1 &= " order by PeriodiskID "
+        strSQL &= " order by PeriodiskID "
 
 
         Dim ersatt As Object
@@ -110,7 +110,7 @@ Public Class PeriodHistorikF
 
 
         Dim i As Integer
-        Dim MyCommand As New OdbcCommand(value1, MyConnection)
+        Dim MyCommand As New OdbcCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("@id", ID)
         Dim Myreader As Odbc.OdbcDataReader = MyCommand.ExecuteReader(CommandBehavior.CloseConnection)
         i = 1

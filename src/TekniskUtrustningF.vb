@@ -63,8 +63,8 @@ Public Class TekniskUtrustningF
         ' searches and writes reach the same database.
         Dim strODBC As String = "DSN=" + odbcsourcer + "; Database=" + CalenderDataBasnamn + ";Uid=v2000;Pwd=" + odbclosen
         Dim strSQL As String = "Select * FROM TekniskUtrustning "
-        Dim Lanl As String
-        Dim ULanl As String
+        Dim lokalLängd As String
+        Dim utrIDLängd As String
 
         ' objCmd is a form field that every search reuses. Its parameters are cleared first so
         ' each reload does not add to the previous set.
@@ -81,18 +81,18 @@ Public Class TekniskUtrustningF
         End If
 
         If LokalRB.Checked = True Then
-            Lanl = Len(SokLokalTB.Text)
+            lokalLängd = Len(SokLokalTB.Text)
             ' This is a prefix match: the length of the search text sets how many leading
             ' characters are compared. For "B2" the clause becomes Left(Lokal,2) = ? and matches
             ' "B201" and "B2-Lager".
-            strSQL = strSQL & "  And Left(Lokal," & Lanl & ") = ? "
+            strSQL = strSQL & "  And Left(Lokal," & lokalLängd & ") = ? "
             objCmd.Parameters.AddWithValue("?", SokLokalTB.Text)
         End If
 
         If UtrustningIDRB.Checked = True Then
-            ULanl = Len(SokUtrIDTB.Text)
+            utrIDLängd = Len(SokUtrIDTB.Text)
             ' Same prefix match on UtrID, so "10" matches "100", "105" and "10A".
-            strSQL = strSQL & "  And Left(UtrID," & ULanl & ") = ? "
+            strSQL = strSQL & "  And Left(UtrID," & utrIDLängd & ") = ? "
             objCmd.Parameters.AddWithValue("?", SokUtrIDTB.Text)
         End If
         strSQL = strSQL & "  order by UtrID"
