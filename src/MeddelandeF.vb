@@ -102,18 +102,16 @@ Public Class MeddelandeF
         ds.AcceptChanges()
     End Sub
 
-    Dim r As Integer
     Dim c As Integer
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
-        r = DataGridView1.CurrentRow.Index
         c = DataGridView1.CurrentCell.ColumnIndex
 
 
         ' The checkbox is not bound, so only the date written to column 7 is saved.
         If c = 4 Then
 
-            DataGridView1((7), DataGridView1.CurrentRow.Index).Value = today
+            DataGridView1(7, DataGridView1.CurrentRow.Index).Value = today
 
         End If
     End Sub
@@ -173,11 +171,11 @@ Public Class MeddelandeF
     Private Sub DataGridView1_UserAddedRow(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.UserAddedRow
 
         ' Fills the hidden columns and marks a new row as unconfirmed.
-        DataGridView1((0), DataGridView1.CurrentRow.Index).Value = gettimestamp()
-        DataGridView1((1), DataGridView1.CurrentRow.Index).Value = KlientID
-        DataGridView1((2), DataGridView1.CurrentRow.Index).Value = Prognamn & " " & vernr
-        DataGridView1((3), DataGridView1.CurrentRow.Index).Value = today
-        DataGridView1((7), DataGridView1.CurrentRow.Index).Value = "Obekräftad"
+        DataGridView1(0, DataGridView1.CurrentRow.Index).Value = gettimestamp()
+        DataGridView1(1, DataGridView1.CurrentRow.Index).Value = KlientID
+        DataGridView1(2, DataGridView1.CurrentRow.Index).Value = Prognamn & " " & vernr
+        DataGridView1(3, DataGridView1.CurrentRow.Index).Value = today
+        DataGridView1(7, DataGridView1.CurrentRow.Index).Value = "Obekräftad"
         ' Mono's grid cancels an open new row and opens another whenever the current cell moves while
         ' its placeholder row is on, so the placeholder is off until the row is committed or taken
         ' away (NyRadAvslutad). The message cell becomes current.

@@ -105,15 +105,9 @@ Public Class PeriodHistorikF
         strSQL &= " order by PeriodiskID "
 
 
-        Dim ersatt As Object
-        ersatt = " "
-
-
-        Dim i As Integer
         Dim MyCommand As New OdbcCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("@id", ID)
         Dim Myreader As Odbc.OdbcDataReader = MyCommand.ExecuteReader(CommandBehavior.CloseConnection)
-        i = 1
 
 
         PeriodiskaUppgifternaCB.Items.Clear()
@@ -122,7 +116,6 @@ Public Class PeriodHistorikF
             While (Myreader.Read())
 
                 PeriodiskaUppgifternaCB.Items.Add(nullhantering(Myreader("PeriodiskID"), "S"))
-                i = i + 1
             End While
             ' "Alla" is added last, and only when at least one task was found.
             PeriodiskaUppgifternaCB.Items.Add("Alla")
@@ -132,7 +125,7 @@ Public Class PeriodHistorikF
         MyConnection.Close()
 
         ' Always returns a single space.
-        Return ersatt
+        Return " "
 
 
     End Function

@@ -128,7 +128,6 @@ Public Class TekniskUtrustningF
         ' Uses CurrentRow rather than e.RowIndex, so a click on a column header refills the fields
         ' from whichever row was already current.
         Dim RowIndex As Integer = DataGridView1.CurrentRow.Index
-        Dim colnr As Object = DataGridView1.CurrentCell.ColumnIndex
 
         UtrIDTB.Text = nullhantering(DataGridView1(0, RowIndex).Value, "S")
         ' Setting the text to "Enkel" or "KomplettInfo" selects that item and raises
@@ -740,9 +739,7 @@ Public Class TekniskUtrustningF
     ''' </summary>
     Sub ChangeColor()
         Dim i As Integer
-        Dim k As Integer
         i = 0
-        k = 0
         For Each row As DataGridViewRow In DataGridView1.Rows
 
             For Each ColumnCell As DataGridViewCell In row.Cells
@@ -764,7 +761,6 @@ Public Class TekniskUtrustningF
                 ColumnCell.Style.Font = New Font(DataGridView1.Font, FontStyle.Bold)
 
             Next
-            k = k + 1
         Next row
     End Sub
     ''' <summary>
@@ -772,22 +768,19 @@ Public Class TekniskUtrustningF
     ''' text; all others get light gray with black text.
     ''' </summary>
     Sub ChangeColor1()
-        Dim i As Integer
         Dim colorv As String
         colorv = ""
-        i = 0
         For Each row As DataGridViewRow In DataGridView1.Rows
             colorv = row.Cells(1).Value
             If colorv = "Enkel" Then
                 row.DefaultCellStyle.BackColor = Color.SaddleBrown
                 row.DefaultCellStyle.ForeColor = Color.White
-                DataGridView1.Rows(i).DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Bold)
+                row.DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Bold)
 
             Else
                 row.DefaultCellStyle.BackColor = Color.LightGray
                 row.DefaultCellStyle.ForeColor = Color.Black
             End If
-            i = i + 1
         Next row
         ' Mono does not repaint rows whose style changed, so the grid is repainted here.
         DataGridView1.Invalidate()
